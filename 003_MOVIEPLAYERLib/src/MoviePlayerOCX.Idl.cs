@@ -69,6 +69,15 @@ namespace MOVIEPLAYERLib
 	public interface _DMoviePlayer
 	{
 		/// <summary>
+		/// The properties take DispIds below the methods; their real numbers are not known.
+		/// </summary>
+		[DispId(1)]
+		string FileName { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In][param: MarshalAs(UnmanagedType.BStr)] set; }
+		[DispId(2)]
+		bool UseVideoColor { get; set; }
+		[DispId(3)]
+		bool IsEOFfirstframe { get; set; }
+		/// <summary>
 		/// The custom methods take DispIds 20 to 42 in sequence, separate from the event ids 1 to
 		/// 4.
 		/// </summary>

@@ -72,6 +72,35 @@ namespace MOVIEPLAYERLib
 		[ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
 	/// <summary>
+	/// The events of _DMoviePlayerEvents as .NET events, one for each method, typed by the
+	/// delegates above.
+	/// </summary>
+	[TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+	public interface _DMoviePlayerEvents_Event
+	{
+		event _DMoviePlayerEvents_OnCompletedEventHandler OnCompleted;
+		event _DMoviePlayerEvents_OnPlayingEventHandler OnPlaying;
+		event _DMoviePlayerEvents_DblClickEventHandler DblClick;
+		event _DMoviePlayerEvents_ClickEventHandler Click;
+		event _DMoviePlayerEvents_KeyDownEventHandler KeyDown;
+		event _DMoviePlayerEvents_KeyUpEventHandler KeyUp;
+		event _DMoviePlayerEvents_MouseDownEventHandler MouseDown;
+		event _DMoviePlayerEvents_MouseEnterEventHandler MouseEnter;
+		event _DMoviePlayerEvents_MouseLeaveEventHandler MouseLeave;
+		event _DMoviePlayerEvents_MouseMoveEventHandler MouseMove;
+		event _DMoviePlayerEvents_MouseUpEventHandler MouseUp;
+	}
+
+	/// <summary>
+	/// The coclass interface: the control's methods and properties together with its events.
+	/// </summary>
+	[Guid("4764E363-C107-4D2E-AEFD-50F8F8122375"), CoClass(typeof(MoviePlayerClass))]
+	[ComImport]
+	public interface MoviePlayer : _DMoviePlayer, _DMoviePlayerEvents_Event
+	{
+	}
+
+	/// <summary>
 	/// The GUID is the CLSID of the registered control, and it must match the registry entry for
 	/// the class to be created. ComSourceInterfaces names the dispinterface whose events map onto
 	/// the delegates above. The string is double-null terminated because the attribute accepts a
@@ -88,6 +117,12 @@ namespace MOVIEPLAYERLib
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		[DispId(20)]
 		public virtual extern void Play();
+		[DispId(1)]
+		public virtual extern string FileName { [MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall)][param: In][param: MarshalAs(UnmanagedType.BStr)] set; }
+		[DispId(2)]
+		public virtual extern bool UseVideoColor { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(3)]
+		public virtual extern bool IsEOFfirstframe { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		[DispId(21)]
 		public virtual extern void Stop();
@@ -166,5 +201,16 @@ namespace MOVIEPLAYERLib
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		[DispId(-552)]
 		public virtual extern void AboutBox();
+		public virtual extern event _DMoviePlayerEvents_OnCompletedEventHandler OnCompleted;
+		public virtual extern event _DMoviePlayerEvents_OnPlayingEventHandler OnPlaying;
+		public virtual extern event _DMoviePlayerEvents_DblClickEventHandler DblClick;
+		public virtual extern event _DMoviePlayerEvents_ClickEventHandler Click;
+		public virtual extern event _DMoviePlayerEvents_KeyDownEventHandler KeyDown;
+		public virtual extern event _DMoviePlayerEvents_KeyUpEventHandler KeyUp;
+		public virtual extern event _DMoviePlayerEvents_MouseDownEventHandler MouseDown;
+		public virtual extern event _DMoviePlayerEvents_MouseEnterEventHandler MouseEnter;
+		public virtual extern event _DMoviePlayerEvents_MouseLeaveEventHandler MouseLeave;
+		public virtual extern event _DMoviePlayerEvents_MouseMoveEventHandler MouseMove;
+		public virtual extern event _DMoviePlayerEvents_MouseUpEventHandler MouseUp;
 	}
 }
