@@ -37,6 +37,13 @@ namespace MoviePlayerStandIn
 			clock.Tick += Step;
 		}
 
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing)
+				clock.Dispose();
+			base.Dispose(disposing);
+		}
+
 		private static void Log(string line)
 		{
 			Console.WriteLine("player: " + line);
