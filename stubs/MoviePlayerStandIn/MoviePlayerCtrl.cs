@@ -174,25 +174,29 @@ namespace MoviePlayerStandIn
 			if (DblClick != null) DblClick();
 		}
 
+		private static void RaiseMouse(string name, Delegate handler, MouseEventArgs e)
+		{
+			short button = Buttons(e.Button), shift = Shift(ModifierKeys);
+			Log(name + "(" + button + ", " + shift + ", " + e.X + ", " + e.Y + ")");
+			if (handler != null) handler.DynamicInvoke(button, shift, e.X, e.Y);
+		}
+
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
-			Log("MouseDown(" + Buttons(e.Button) + ", " + Shift(ModifierKeys) + ", " + e.X + ", " + e.Y + ")");
-			if (mouseDown != null) mouseDown(Buttons(e.Button), Shift(ModifierKeys), e.X, e.Y);
+			RaiseMouse("MouseDown", mouseDown, e);
 		}
 
 		protected override void OnMouseMove(MouseEventArgs e)
 		{
 			base.OnMouseMove(e);
-			Log("MouseMove(" + Buttons(e.Button) + ", " + Shift(ModifierKeys) + ", " + e.X + ", " + e.Y + ")");
-			if (mouseMove != null) mouseMove(Buttons(e.Button), Shift(ModifierKeys), e.X, e.Y);
+			RaiseMouse("MouseMove", mouseMove, e);
 		}
 
 		protected override void OnMouseUp(MouseEventArgs e)
 		{
 			base.OnMouseUp(e);
-			Log("MouseUp(" + Buttons(e.Button) + ", " + Shift(ModifierKeys) + ", " + e.X + ", " + e.Y + ")");
-			if (mouseUp != null) mouseUp(Buttons(e.Button), Shift(ModifierKeys), e.X, e.Y);
+			RaiseMouse("MouseUp", mouseUp, e);
 		}
 
 		protected override void OnMouseEnter(EventArgs e)
