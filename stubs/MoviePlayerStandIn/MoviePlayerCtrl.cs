@@ -213,20 +213,24 @@ namespace MoviePlayerStandIn
 			if (mouseLeave != null) mouseLeave();
 		}
 
+		// The handlers get the key code by reference; the one they hand back is printed.
+		private static void RaiseKey(string name, Delegate handler, KeyEventArgs e)
+		{
+			object[] args = { (short)e.KeyCode, Shift(e.Modifiers) };
+			if (handler != null) handler.DynamicInvoke(args);
+			Log(name + "(" + (short)e.KeyCode + ", " + args[1] + ") -> key code " + args[0]);
+		}
+
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
-			short keyCode = (short)e.KeyCode;
-			if (keyDown != null) keyDown(ref keyCode, Shift(e.Modifiers));
-			Log("KeyDown(" + (short)e.KeyCode + ", " + Shift(e.Modifiers) + ") -> key code " + keyCode);
+			RaiseKey("KeyDown", keyDown, e);
 		}
 
 		protected override void OnKeyUp(KeyEventArgs e)
 		{
 			base.OnKeyUp(e);
-			short keyCode = (short)e.KeyCode;
-			if (keyUp != null) keyUp(ref keyCode, Shift(e.Modifiers));
-			Log("KeyUp(" + (short)e.KeyCode + ", " + Shift(e.Modifiers) + ") -> key code " + keyCode);
+			RaiseKey("KeyUp", keyUp, e);
 		}
 
 		public event _DMoviePlayerEvents_OnCompletedEventHandler OnCompleted;
